@@ -6,7 +6,7 @@ Partial Public Class Form1
     Private Sub Form1_Load()
 
         NotifyIcon1.Icon = Me.Icon
-        AddHandler Microsoft.Win32.SystemEvents.PowerModeChanged, AddressOf MonitorOffHandler
+        AddHandler Microsoft.Win32.SystemEvents.PowerModeChanged, AddressOf Plan_Changed
         KryptonComboBox1.Items.Clear()
         KryptonComboBox2.Items.Clear()
         KryptonComboBox3.Items.Clear()
@@ -297,6 +297,311 @@ Partial Public Class Form1
         PPlan.Visible = False
         Opts.Visible = True
         TrayOpts.Visible = False
+    End Sub
+
+    Private Sub TrayIcon()
+        KryptonCheckButton1.Checked = False
+        KryptonCheckButton2.Checked = False
+        KryptonCheckButton3.Checked = True
+        PPlan.Visible = False
+        Opts.Visible = False
+        TrayOpts.Visible = True
+    End Sub
+
+    Private Sub Timer1_Tick()
+        Dim line As PowerLineStatus = psBattery.PowerLineStatus
+        Dim flag As BatteryFlag = psBattery.BatteryChargeStatus
+        p_perc = CInt(psBattery.BatteryLifePercent * 100)
+        ' The words go after each label's own "...:" text, which Load_Translation may have changed.
+        If line = PowerLineStatus.Online Then
+            tmp_val = ching
+        ElseIf line = PowerLineStatus.Offline Then
+            tmp_val = unching
+        Else
+            tmp_val = unknwn
+        End If
+        KryptonLabel1.Values.Text = KryptonLabel1.Values.Text.Split(":"c)(0) & ": " & tmp_val
+        ' Unknown sets every bit, so it is tested first. Between Low and High no bit is set.
+        If flag = BatteryFlag.Unknown Then
+            tmp_val = unknwn
+        ElseIf flag And BatteryFlag.NoSystemBattery Then
+            tmp_val = states(3)
+        ElseIf flag And BatteryFlag.Critical Then
+            tmp_val = states(2)
+        ElseIf flag And BatteryFlag.Low Then
+            tmp_val = states(1)
+        ElseIf flag And BatteryFlag.High Then
+            tmp_val = states(0)
+        Else
+            tmp_val = ""
+        End If
+        KryptonLabel2.Values.Text = KryptonLabel2.Values.Text.Split(":"c)(0) & ": " & p_perc & "% " & tmp_val
+        If psBattery.BatteryLifeRemaining < 0 Then
+            tmp_val = unknwn
+        Else
+            tmp_val = psBattery.BatteryLifeRemaining \ 3600 & " h " & (psBattery.BatteryLifeRemaining Mod 3600) \ 60 & " min"
+        End If
+        KryptonLabel3.Values.Text = KryptonLabel3.Values.Text.Split(":"c)(0) & ": " & tmp_val
+
+        ' pcs is Nothing at the first reading, so a start on battery switches nothing.
+        If pcs IsNot Nothing AndAlso pcs <> line.ToString Then
+            If line = PowerLineStatus.Online Then
+                Change_Plan(KryptonComboBox1.Text)
+                If KryptonCheckBox2.Checked Then Enable_Theme()
+                If KryptonCheckBox4.Checked Then Run_Sidebar()
+                If KryptonCheckBox6.Checked Then Backlight_ON()
+            ElseIf line = PowerLineStatus.Offline Then
+                Change_Plan(KryptonComboBox2.Text)
+                If KryptonCheckBox2.Checked Then Disable_Themes()
+                If KryptonCheckBox4.Checked Then Disable_Sidebar()
+                If KryptonCheckBox6.Checked Then Close_BackLight()
+            End If
+        End If
+        pcs = line.ToString
+        ' The low battery plan is taken once a discharge; mains clears planchanged.
+        If line = PowerLineStatus.Online Then
+            planchanged = False
+        ElseIf line = PowerLineStatus.Offline And KryptonCheckBox7.Checked And p_perc < KryptonNumericUpDown1.Value And Not planchanged Then
+            Change_Plan(KryptonComboBox3.Text)
+            planchanged = True
+        End If
+
+        ' Red, orange or green below 33, below 66 and above, as the Tray Icon tab shows them.
+        If KryptonRadioButton1.Checked Then
+            If p_perc < 33 Then
+                CType(brushToUse, SolidBrush).Color = Color.Red
+            ElseIf p_perc < 66 Then
+                CType(brushToUse, SolidBrush).Color = Color.DarkOrange
+            Else
+                CType(brushToUse, SolidBrush).Color = Color.Green
+            End If
+            g.Clear(Color.Transparent)
+            g.DrawString(p_perc.ToString, fontToUse, brushToUse, 0, 2)
+            Try
+                DestroyIcon(hIcon)
+            Catch
+            End Try
+            hIcon = bitmapText.GetHicon
+            NotifyIcon1.Icon = Icon.FromHandle(hIcon)
+        ElseIf KryptonRadioButton2.Checked Then
+            If p_perc < 33 Then
+                NotifyIcon1.Icon = My.Resources.empty
+            ElseIf p_perc < 66 Then
+                NotifyIcon1.Icon = My.Resources.mid
+            Else
+                NotifyIcon1.Icon = My.Resources.full
+            End If
+        Else
+            NotifyIcon1.Icon = Me.Icon
+        End If
+    End Sub
+
+    Private Sub NotifyHover()
+        Dim tPlan As String = ""
+        For Each tItem As System.Windows.Forms.ListViewItem In ListView1.Items
+            If tItem.Checked Then tPlan = tItem.Text
+        Next
+        ' NotifyIcon text takes at most 63 characters.
+        NotifyIcon1.Text = Microsoft.VisualBasic.Left(CInt(psBattery.BatteryLifePercent * 100) & "% - " & KryptonLabel1.Values.Text & " - " & tPlan, 63)
+    End Sub
+
+    ''' <summary>
+    ''' Handles SystemEvents.PowerModeChanged from Form1_Load on; Main and Plans remove it on exit.
+    ''' </summary>
+    Friend Sub Plan_Changed(ByVal sender As Object, ByVal e As Microsoft.Win32.PowerModeChangedEventArgs)
+        If e.Mode = Microsoft.Win32.PowerModes.StatusChange Then
+            Timer1_Tick()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Makes the listed plan of that name the active one, with powercfg started as CMD_Get_GUIDS
+    ''' starts it, and marks it in ListView1. A name that is not listed switches nothing.
+    ''' </summary>
+    Private Sub Change_Plan(ByVal PlanName As String)
+        Dim Plan As System.Windows.Forms.ListViewItem = Nothing
+        For Each tItem As System.Windows.Forms.ListViewItem In ListView1.Items
+            If tItem.Text = PlanName Then Plan = tItem
+        Next
+        If Plan Is Nothing Then Exit Sub
+        Process.StartInfo.Arguments = "/C " & """" & "powercfg /SETACTIVE " & Plan.SubItems(1).Text & """"
+        Process.Start()
+        Process.StandardOutput.ReadToEnd()
+        Process.WaitForExit()
+        If Process.ExitCode <> 0 Then Exit Sub
+        For Each tItem As System.Windows.Forms.ListViewItem In ListView1.Items
+            tItem.Checked = tItem Is Plan
+            tItem.Selected = tItem.Checked
+            tItem.ImageIndex = If(tItem.Checked, 0, -1)
+        Next
+    End Sub
+
+    Private Sub KryptonButton1_Click()
+        If ListView1.SelectedItems.Count = 0 Then
+            MsgBox("Select a power plan to switch to.", MsgBoxStyle.Exclamation, Me.Text)
+            Exit Sub
+        End If
+        Change_Plan(ListView1.SelectedItems(0).Text)
+    End Sub
+
+    Private Sub ContextMenuStrip1_Opening()
+        PowerPlanToolStripMenuItem.DropDownItems.Clear()
+        For Each tItem As System.Windows.Forms.ListViewItem In ListView1.Items
+            CType(PowerPlanToolStripMenuItem.DropDownItems.Add(tItem.Text), ToolStripMenuItem).Checked = tItem.Checked
+        Next
+    End Sub
+
+    Private Sub Change_Plan_toolstrip(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+        Change_Plan(e.ClickedItem.Text)
+    End Sub
+
+    Private Sub KryptonButton2_Click()
+        Open_Control_Panel()
+    End Sub
+
+    Private Sub PowerOptionsToolStripMenuItem_Click()
+        Open_Control_Panel()
+    End Sub
+
+    Private Sub SendToTray()
+        Me.Hide()
+    End Sub
+
+    Private Sub NotifyIcon1_MouseDoubleClick()
+        Me.Show()
+        Me.WindowState = FormWindowState.Normal
+        Me.Activate()
+    End Sub
+
+    ''' <summary>
+    ''' Main is the application's main form: closing it saves the options in me_close and ends the
+    ''' program, which closing Form1 never does.
+    ''' </summary>
+    Private Sub Exit_App()
+        Main.Close()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click()
+        Exit_App()
+    End Sub
+
+    Private Sub KryptonButton3_Click()
+        Close_Monitor()
+    End Sub
+
+    Private Sub Timer2_Tick()
+        Try
+            EmptyWorkingSet(System.Diagnostics.Process.GetCurrentProcess.Handle)
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Run at Windows StartUp. Load_options ticks the box from the Run key before loadfinished is
+    ''' set, so only the user's own ticks write it.
+    ''' </summary>
+    Private Sub KryptonCheckBox1_CheckedChanged()
+        If Not loadfinished Then Exit Sub
+        If KryptonCheckBox1.Checked Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzPowerManager", Application.ExecutablePath)
+        Else
+            My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue("MzPowerManager", False)
+        End If
+    End Sub
+
+    Private Sub ContextMenuStrip2_Opening()
+        LanToolStripMenuItem.DropDownItems.Clear()
+        For Each tFile As String In IO.Directory.GetFiles(Application.StartupPath & "\Languages", "*.xml")
+            Dim tLanguage As String = IO.Path.GetFileNameWithoutExtension(tFile)
+            CType(LanToolStripMenuItem.DropDownItems.Add(tLanguage), ToolStripMenuItem).Checked = (tLanguage = _Language_)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Languages\(language).xml beside the exe names controls and menu items by Name, with their
+    ''' texts, and holds unknwn, ching, unching and the four states in order. A language with no
+    ''' file leaves the texts as they are.
+    ''' </summary>
+    Private Sub Load_Translation(ByVal Language As String)
+        Dim tPath As String = Application.StartupPath & "\Languages\" & Language & ".xml"
+        If Not IO.File.Exists(tPath) Then Exit Sub
+        xmlDoc.Load(tPath)
+        Dim tState As Integer = 0
+        For Each tNode As XmlNode In xmlDoc.DocumentElement.ChildNodes
+            Select Case tNode.Name
+                Case "unknwn"
+                    unknwn = tNode.InnerText
+                Case "ching"
+                    ching = tNode.InnerText
+                Case "unching"
+                    unching = tNode.InnerText
+                Case "states"
+                    states(tState) = tNode.InnerText
+                    tState += 1
+                Case Else
+                    For Each tControl As Object In Me.Controls.Find(tNode.Name, True)
+                        If TypeOf tControl Is KryptonHeader Then
+                            tControl.Values.Heading = tNode.InnerText
+                        Else
+                            tControl.Values.Text = tNode.InnerText
+                        End If
+                    Next
+                    For Each tMenu As ContextMenuStrip In {ContextMenuStrip1, ContextMenuStrip2}
+                        For Each tItem As ToolStripItem In tMenu.Items.Find(tNode.Name, True)
+                            tItem.Text = tNode.InnerText
+                        Next
+                    Next
+            End Select
+        Next
+    End Sub
+
+    Private Sub LanToolStripMenuItem_Click(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+        _Language_ = e.ClickedItem.Text
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzPowerManager_Language", _Language_)
+        Load_Translation(_Language_)
+        Timer1_Tick()
+    End Sub
+
+    Private Sub Change_Theme(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+        Select Case e.ClickedItem.Name
+            Case "Office2010BlueToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2010Blue
+            Case "Office2010BlackToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2010Black
+            Case "Office2010SilverToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2010Silver
+            Case "Office2007BlueToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2007Blue
+            Case "Office2007BlackToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2007Black
+            Case "Office2007SilverToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2007Silver
+            Case "SparkleOrangeToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.SparkleOrange
+            Case "SparklePurpleToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.SparklePurple
+            Case "SparkleToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.SparkleBlue
+            Case "Office2003ToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.ProfessionalOffice2003
+            Case "ProfessionalSystemToolStripMenuItem"
+                KryptonManager1.GlobalPaletteMode = PaletteModeManager.ProfessionalSystem
+        End Select
+    End Sub
+
+    Private Sub CheckForUpdatesToolStripMenuItem_Click()
+        Try
+            Shell(Application.StartupPath & "\MzUltimateToolsUpdater.exe -" & Application.ProductName & " -" & Application.ProductVersion & " -" & _Language_ & "?", AppWinStyle.Hide)
+        Catch
+        End Try
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click()
+        MsgBox(Application.ProductName & " " & Application.ProductVersion & vbCrLf & Application.CompanyName, MsgBoxStyle.Information, AboutToolStripMenuItem.Text)
+    End Sub
+
+    Private Sub KryptonLinkLabel1_LinkClicked()
+        AboutToolStripMenuItem_Click()
     End Sub
 
 End Class

@@ -121,4 +121,51 @@ Partial Public Class Form1
         Timer2_Tick()
     End Sub
 
+    Private Sub Form1_LoadHandler(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Form1_Load()
+    End Sub
+
+    Private Sub Timer1_TickHandler(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
+        Timer1_Tick()
+    End Sub
+
+    Private Sub MzPowerManagerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MzPowerManagerToolStripMenuItem.Click
+        NotifyIcon1_MouseDoubleClick()
+    End Sub
+
+    Private Sub TurnOffScreenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TurnOffScreenToolStripMenuItem.Click
+        Close_Monitor()
+    End Sub
+
+    Private Sub TurnOffBacklightToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TurnOffBacklightToolStripMenuItem.Click
+        Close_BackLight()
+    End Sub
+
+    Private Sub DisableAeroToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DisableAeroToolStripMenuItem.Click
+        Disable_Themes()
+    End Sub
+
+    Private Sub CloseWindowsSidebarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseWindowsSidebarToolStripMenuItem.Click
+        Disable_Sidebar()
+    End Sub
+
+    Private Sub KryptonCheckBox1_CheckedChangedHandler(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonCheckBox1.CheckedChanged
+        KryptonCheckBox1_CheckedChanged()
+    End Sub
+
+    ''' <summary>
+    ''' The Settings button opens ContextMenuStrip2 just under itself.
+    ''' </summary>
+    Private Sub KryptonButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonButton4.Click
+        ContextMenuStrip2.Show(KryptonButton4, 0, KryptonButton4.Height)
+    End Sub
+
+    Private Sub ContextMenuStrip2_OpeningHandler(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
+        ContextMenuStrip2_Opening()
+    End Sub
+
+    Private Sub CheckForUpdatesToolStripMenuItem_ClickHandler(ByVal sender As Object, ByVal e As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        CheckForUpdatesToolStripMenuItem_Click()
+    End Sub
+
 End Class

@@ -77,17 +77,6 @@ Partial Public Class Form1
 
     Private Const WM_SYSCOMMAND As Integer = &H112
 
-    ''' <summary>
-    ''' Members after PowerDeviceUnspecified count up by one, so PowerDeviceD0 is 1 and
-    ''' PowerDeviceD3 is 4. Reordering the members changes the values sent to DevicePowerNotify.
-    ''' </summary>
-    Enum PowerState As Integer
-        PowerDeviceUnspecified = 0
-        PowerDeviceD0
-        PowerDeviceD1
-        PowerDeviceD2
-        PowerDeviceD3
-    End Enum
 
     ''' <summary>
     ''' The enum's underlying type is Integer, so deviceState is marshalled as a 32-bit value.
