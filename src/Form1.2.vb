@@ -465,6 +465,9 @@ Partial Public Class Form1
 
     Private Sub SendToTray()
         Me.Hide()
+        ' From Form1_Load (Start Minimized) the Show that raised Load shows the form after it, so
+        ' it is hidden again once that Show is done.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Hide))
     End Sub
 
     Private Sub NotifyIcon1_MouseDoubleClick()

@@ -42,6 +42,17 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub Start_minimized_starts_in_the_tray()
+        Registry.SetValue(OptionsKey, "Mini", 1)
+
+        Dim form As Form1 = Start()
+        Application.DoEvents()
+
+        Assert.True(form.KryptonCheckBox8.Checked)
+        Assert.False(form.Visible)
+    End Sub
+
+    <Fact>
     Public Sub Tab_buttons_show_one_panel_each()
         Dim form As Form1 = Start()
 
