@@ -77,7 +77,6 @@ Partial Public Class Form1
 
     Private Const WM_SYSCOMMAND As Integer = &H112
 
-
     ''' <summary>
     ''' The enum's underlying type is Integer, so deviceState is marshalled as a 32-bit value.
     ''' </summary>
