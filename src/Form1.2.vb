@@ -336,10 +336,11 @@ Partial Public Class Form1
             tmp_val = ""
         End If
         KryptonLabel2.Values.Text = KryptonLabel2.Values.Text.Split(":"c)(0) & ": " & p_perc & "% " & tmp_val
-        If psBattery.BatteryLifeRemaining < 0 Then
+        Dim remaining As Integer = psBattery.BatteryLifeRemaining
+        If remaining < 0 Then
             tmp_val = unknwn
         Else
-            tmp_val = psBattery.BatteryLifeRemaining \ 3600 & " h " & (psBattery.BatteryLifeRemaining Mod 3600) \ 60 & " min"
+            tmp_val = remaining \ 3600 & " h " & (remaining Mod 3600) \ 60 & " min"
         End If
         KryptonLabel3.Values.Text = KryptonLabel3.Values.Text.Split(":"c)(0) & ": " & tmp_val
 
@@ -402,7 +403,8 @@ Partial Public Class Form1
             If tItem.Checked Then tPlan = tItem.Text
         Next
         ' NotifyIcon text takes at most 63 characters.
-        NotifyIcon1.Text = Microsoft.VisualBasic.Left(CInt(psBattery.BatteryLifePercent * 100) & "% - " & KryptonLabel1.Values.Text & " - " & tPlan, 63)
+        ' p_perc and KryptonLabel1 hold the last tick's reading.
+        NotifyIcon1.Text = Microsoft.VisualBasic.Left(p_perc & "% - " & KryptonLabel1.Values.Text & " - " & tPlan, 63)
     End Sub
 
     ''' <summary>
