@@ -356,6 +356,9 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonNumericUpDown
         Inherits NumericUpDown
+
+        ' Kept here and not handed on: Mono's NumericUpDown draws no text while it is aligned Right.
+        Public Shadows Property TextAlign() As HorizontalAlignment
     End Class
 
     ''' <summary>A one-pixel line between areas.</summary>
