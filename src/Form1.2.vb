@@ -33,8 +33,10 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Me_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.FormClosing
-        ' Closing the window never exits the program; it only hides it to the tray.
+    Private Sub Me_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing the window only hides it to the tray; a logoff, shutdown or application exit
+        ' closes it.
+        If e.CloseReason = CloseReason.WindowsShutDown Or e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         e.Cancel = True
         SendToTray()
     End Sub

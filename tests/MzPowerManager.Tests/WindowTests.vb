@@ -39,6 +39,10 @@ Public Class WindowTests
         form.MzPowerManagerToolStripMenuItem.PerformClick()
         Assert.True(form.Visible)
         Assert.Equal(FormWindowState.Normal, form.WindowState)
+
+        Dim logoff As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {logoff})
+        Assert.False(logoff.Cancel)
     End Sub
 
     <Fact>
