@@ -17,7 +17,9 @@ Public Class Main
         '// If there is another instance and running, close
         If allPs.Length > 1 Then
 
-            ' Closing still raises FormClosing, so me_close also runs for this duplicate instance.
+            ' Closing still raises FormClosing; me_close must not save this duplicate's unloaded
+            ' Form1 over the running instance's options.
+            RemoveHandler MyBase.FormClosing, AddressOf Main_FormClosing
             Me.Close()
 
         Else
@@ -170,7 +172,7 @@ Public Class Main
 
 
     ''' <summary>
-    ''' This runs for every close reason, including the duplicate-instance close in Main_Load.
+    ''' This runs for every close reason but the duplicate-instance close in Main_Load.
     ''' </summary>
     Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 

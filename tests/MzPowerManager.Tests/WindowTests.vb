@@ -46,6 +46,30 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub A_second_start_closes_itself_and_keeps_the_saved_options()
+        Registry.SetValue(OptionsKey, "LowerVal", 15)
+        ' A running process of this one's name, as the first instance is to a second start.
+        Dim twin As String = Path.Combine(Path.GetTempPath, Process.GetCurrentProcess.ProcessName)
+        File.Copy("/bin/sleep", twin, True)
+        Dim running As Process = Process.Start(twin, "60")
+        Try
+            Dim main As Main = Global.MzPowerManager.My.MyProject.Forms.Main
+            ' Windows makes the handle before Load, so that Close raises FormClosing; Mono then
+            ' throws from Show, as a second ./start shows.
+            Dim handle As IntPtr = main.Handle
+            Try
+                main.Show()
+            Catch ex As ObjectDisposedException
+            End Try
+
+            Assert.True(main.IsDisposed)
+            Assert.Equal(15, Registry.GetValue(OptionsKey, "LowerVal", Nothing))
+        Finally
+            running.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Start_minimized_starts_in_the_tray()
         Registry.SetValue(OptionsKey, "Mini", 1)
 
