@@ -12,7 +12,9 @@ Partial Public Class Form1
         KryptonComboBox3.Items.Clear()
         ListView1.Items.Clear()
         ListView2.Items.Clear()
-        _Language_ = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzPowerManager_Language", "English")
+        ' Windows' GetValue gives Nothing, not the default, while the key itself is missing (the
+        ' first run).
+        _Language_ = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzPowerManager_Language", "English"), "English")
         Load_Translation(_Language_)
         ' Order matters. CMD_Get_GUIDS fills ListView2, the next call parses it into ListView1 and
         ' the three combo boxes, and Load_options needs those items to restore saved selections.
@@ -49,7 +51,8 @@ Partial Public Class Form1
                 KryptonCheckBox1.Checked = True
             End If
         Next
-        Dim icon As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Icon", "0")
+        Registrykey.Close()
+        Dim icon As String = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Icon", "0"), "0")
         ' Stored values "0", "1" and "2" map to radio buttons 3, 2 and 1 in reverse order. Any
         ' other value leaves all three unchecked.
         If icon = "0" Then
@@ -98,7 +101,7 @@ Partial Public Class Form1
         ' A non-numeric or out-of-range stored value throws and is ignored, so the control keeps
         ' its current value.
         Try
-            KryptonNumericUpDown1.Value = CDec(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerVal", "30"))
+            KryptonNumericUpDown1.Value = CDec(If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerVal", "30"), "30"))
         Catch
         End Try
 
