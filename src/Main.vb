@@ -31,7 +31,7 @@ Public Class Main
             ' Mini is stored as a DWord, so this compares the integer 1 with "1" through late
             ' binding. A missing value returns the "0" default. A missing key returns Nothing,
             ' which does not equal "1".
-            If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Mini", "0") = "1" Then
+            If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Mini", "0") = "1" Then
 
                 Form1.Activate()
 
@@ -57,15 +57,15 @@ Public Class Main
 
                 ' With DWord kind, the string "2" is converted to the integer 2. A non-numeric
                 ' string would throw here, and the empty Catch would swallow it.
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Icon", "2", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Icon", "2", Microsoft.Win32.RegistryValueKind.DWord)
 
             ElseIf Form1.KryptonRadioButton2.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Icon", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Icon", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Icon", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Icon", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
@@ -75,80 +75,80 @@ Public Class Main
 
             If Form1.KryptonCheckBox7.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "LowerThan", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerThan", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "LowerThan", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerThan", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
             ' Value is a Decimal and is converted to a 32-bit integer for the DWord.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "LowerVal", Form1.KryptonNumericUpDown1.Value, Microsoft.Win32.RegistryValueKind.DWord)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerVal", Form1.KryptonNumericUpDown1.Value, Microsoft.Win32.RegistryValueKind.DWord)
             ' The plan is saved as the combo box text, not as an index, and is stored as a string
             ' value.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "LowerPlan", CStr(Form1.KryptonComboBox3.Text))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerPlan", Form1.KryptonComboBox3.Text)
 
             '// Aero
             If Form1.KryptonCheckBox2.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Aero", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Aero", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Aero", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Aero", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
             '// SideBar
             If Form1.KryptonCheckBox4.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Sidebar", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Sidebar", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Sidebar", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Sidebar", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
             '// BackLight
             If Form1.KryptonCheckBox6.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "BackLight", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "BackLight", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "BackLight", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "BackLight", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Plug", CStr(Form1.KryptonComboBox1.Text))
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "UnPlug", CStr(Form1.KryptonComboBox2.Text))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Plug", Form1.KryptonComboBox1.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "UnPlug", Form1.KryptonComboBox2.Text)
 
 
             '// Start Mini
             If Form1.KryptonCheckBox8.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Mini", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Mini", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Mini", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Mini", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
             '// CheckUpdates
             If Form1.KryptonCheckBox3.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Upd", "1", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Upd", "1", Microsoft.Win32.RegistryValueKind.DWord)
 
             Else
 
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "Upd", "0", Microsoft.Win32.RegistryValueKind.DWord)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "Upd", "0", Microsoft.Win32.RegistryValueKind.DWord)
 
             End If
 
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software" & Chr(92) & "Gartalin Ultimate Tools" & Chr(92) & "MzPowerManager", "LowerVal", Form1.KryptonNumericUpDown1.Value, Microsoft.Win32.RegistryValueKind.DWord)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerVal", Form1.KryptonNumericUpDown1.Value, Microsoft.Win32.RegistryValueKind.DWord)
 
             '// Removing EventHandler
             Dim ddf As New Plans
