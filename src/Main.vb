@@ -43,8 +43,8 @@ Public Class Main
 
     ''' <summary>
     ''' Each Try block stands alone. If a write in the large middle block throws, every later write
-    ''' in that block and the _powerSchemeChanged call are skipped, but the handler removal and icon
-    ''' hiding still run.
+    ''' in that block and the RemovePlanChangedHandler call are skipped, but the handler removal and
+    ''' icon hiding still run.
     ''' </summary>
     Private Sub me_close()
 
@@ -151,8 +151,8 @@ Public Class Main
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzPowerManager", "LowerVal", Form1.KryptonNumericUpDown1.Value, Microsoft.Win32.RegistryValueKind.DWord)
 
             '// Removing EventHandler
-            Dim ddf As New Plans
-            ddf._powerSchemeChanged()
+            Dim powerPlans As New Plans
+            powerPlans.RemovePlanChangedHandler()
 
         Catch : End Try
 

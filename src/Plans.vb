@@ -1,5 +1,5 @@
 ''' <summary>
-''' The power scheme watch. Main calls _powerSchemeChanged on exit ("Removing EventHandler").
+''' The power scheme watch. Main calls RemovePlanChangedHandler on exit ("Removing EventHandler").
 ''' </summary>
 Public Class Plans
 
@@ -7,7 +7,7 @@ Public Class Plans
     ''' Removes Form1.Plan_Changed, which Form1_Load added to SystemEvents.PowerModeChanged. A
     ''' handler left on that shared event keeps Form1 reachable.
     ''' </summary>
-    Public Sub _powerSchemeChanged()
+    Public Sub RemovePlanChangedHandler()
         RemoveHandler Microsoft.Win32.SystemEvents.PowerModeChanged, AddressOf Form1.Plan_Changed
     End Sub
 
