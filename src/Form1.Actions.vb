@@ -174,55 +174,49 @@ Partial Public Class Form1
     End Sub
 
     Private Sub GUID_Names_and_Numbers()
-        Dim AnyCaseAsSelected As Boolean
+        Dim IsActive As Boolean
         Dim parCheck As Integer
+        Dim PlanName As String
         Dim GUID As String
-        Dim LName As String
         Dim parCheck2 As Integer
-        Dim MyLen As Integer
-        Dim tLine, ItePLan As System.Windows.Forms.ListViewItem
+        Dim tLine, PlanItem As System.Windows.Forms.ListViewItem
         Dim Lin As String
         For Each tLine In ListView2.Items
             Lin = tLine.Text
-            MyLen = tLine.Text.Length
             parCheck = Lin.IndexOf("(")
-            AnyCaseAsSelected = False
+            IsActive = False
             ' A trailing "*" marks the active scheme in the listing, so only that row is
             ' pre-selected and checked.
             If Lin.EndsWith("*") Then
-                AnyCaseAsSelected = True
+                IsActive = True
             End If
             parCheck2 = Lin.LastIndexOf(")") - 1
             ' Worked example: for "X: abc (Bal) *", parCheck = 7 and parCheck2 = 10, so
-            ' Substring(8, 3) gives "Bal". The text inside the parentheses is what lands in the
-            ' item text and the combo boxes, despite the variable's name.
-            Dim result As String = Lin.Substring(parCheck + 1, parCheck2 - parCheck)
-            Dim charsToTrim As Char() = {" "c}
-            GUID = result.Trim(charsToTrim)
-            If Not AnyCaseAsSelected Then
-                ItePLan = ListView1.Items.Add(GUID)
+            ' Substring(8, 3) gives "Bal". The plan's name inside the parentheses is what lands in
+            ' the item text and the combo boxes.
+            PlanName = Lin.Substring(parCheck + 1, parCheck2 - parCheck).Trim(" "c)
+            If Not IsActive Then
+                PlanItem = ListView1.Items.Add(PlanName)
             Else
-                ItePLan = ListView1.Items.Add(GUID, 0)
-                ItePLan.Selected = True
-                ItePLan.Checked = True
+                PlanItem = ListView1.Items.Add(PlanName, 0)
+                PlanItem.Selected = True
+                PlanItem.Checked = True
             End If
             Dim parCheck1 As Integer = Lin.IndexOf(":")
-            ' The text between ":" and "(" becomes the subitem. In the same example, Substring(2,
+            ' The GUID between ":" and "(" becomes the subitem. In the same example, Substring(2,
             ' 5) gives " abc ", which trims to "abc".
-            Dim result1 As String = Lin.Substring(parCheck1 + 1, parCheck - parCheck1 - 1)
-            charsToTrim = {" "c}
-            LName = result1.Trim(charsToTrim)
-            ItePLan.SubItems.Add(LName)
-            KryptonComboBox1.Items.Add(ItePLan.Text)
-            KryptonComboBox2.Items.Add(ItePLan.Text)
-            KryptonComboBox3.Items.Add(ItePLan.Text)
+            GUID = Lin.Substring(parCheck1 + 1, parCheck - parCheck1 - 1).Trim(" "c)
+            PlanItem.SubItems.Add(GUID)
+            KryptonComboBox1.Items.Add(PlanItem.Text)
+            KryptonComboBox2.Items.Add(PlanItem.Text)
+            KryptonComboBox3.Items.Add(PlanItem.Text)
         Next
     End Sub
 
     Private Sub Close_Monitor()
         Try
-            ' For SC_MONITORPOWER, lParam 2 turns the display off. 1 is low power and -1 is on.
-            SendMessage(Me.Handle, WM_SYSCOMMAND, SC_MONITORPOWER, 2)
+            ' For SC_MONITORPOWER, MONITOR_OFF turns the display off. 1 is low power, MONITOR_ON is on.
+            SendMessage(Me.Handle, WM_SYSCOMMAND, SC_MONITORPOWER, MONITOR_OFF)
         Catch
         End Try
     End Sub

@@ -9,19 +9,19 @@ Partial Public Class Form1
     ''' </summary>
     Public Enum BatteryFlag As Byte
         ''' <summary>
-        ''' 4 * 32 = 128, the top bit of the byte, which lies outside the four status bits.
+        ''' 128 is the top bit of the byte, which lies outside the four status bits.
         ''' </summary>
-        NoSystemBattery = CByte(4 * 32)
+        NoSystemBattery = 128
 
-        High = CByte(1)
+        High = 1
 
-        Low = CByte(2)
+        Low = 2
 
-        Critical = CByte(4)
+        Critical = 4
 
-        Charging = CByte(8)
+        Charging = 8
 
-        Unknown = CByte(1 * 255)
+        Unknown = 255
     End Enum
 #End Region
 
