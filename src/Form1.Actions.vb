@@ -252,7 +252,7 @@ Partial Public Class Form1
 
     Private Sub Open_Control_Panel()
         Try
-            Shell(Environment.SystemDirectory.ToString & "\control powercfg.cpl", AppWinStyle.NormalFocus)
+            Shell(Environment.SystemDirectory & "\control powercfg.cpl", AppWinStyle.NormalFocus)
         Catch
         End Try
     End Sub
@@ -343,8 +343,8 @@ Partial Public Class Form1
         End If
         KryptonLabel3.Values.Text = KryptonLabel3.Values.Text.Split(":"c)(0) & ": " & tmp_val
 
-        ' pcs is Nothing at the first reading, so a start on battery switches nothing.
-        If pcs IsNot Nothing AndAlso pcs <> line.ToString Then
+        ' lastLineStatus is Nothing at the first reading, so a start on battery switches nothing.
+        If lastLineStatus IsNot Nothing AndAlso lastLineStatus <> line.ToString Then
             If line = PowerLineStatus.Online Then
                 Change_Plan(KryptonComboBox1.Text)
                 If KryptonCheckBox2.Checked Then Enable_Theme()
@@ -357,7 +357,7 @@ Partial Public Class Form1
                 If KryptonCheckBox6.Checked Then Close_BackLight()
             End If
         End If
-        pcs = line.ToString
+        lastLineStatus = line.ToString
         ' The low battery plan is taken once a discharge; mains clears planchanged.
         If line = PowerLineStatus.Online Then
             planchanged = False
@@ -452,7 +452,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub Change_Plan_toolstrip(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+    Private Sub Change_Plan_toolstrip(ByVal sender As ToolStripMenuItem, ByVal e As ToolStripItemClickedEventArgs)
         Change_Plan(e.ClickedItem.Text)
     End Sub
 
@@ -559,14 +559,14 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub LanToolStripMenuItem_Click(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+    Private Sub LanToolStripMenuItem_Click(ByVal sender As ToolStripMenuItem, ByVal e As ToolStripItemClickedEventArgs)
         _Language_ = e.ClickedItem.Text
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzPowerManager_Language", _Language_)
         Load_Translation(_Language_)
         Timer1_Tick()
     End Sub
 
-    Private Sub Change_Theme(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+    Private Sub Change_Theme(ByVal sender As ToolStripMenuItem, ByVal e As ToolStripItemClickedEventArgs)
         Select Case e.ClickedItem.Name
             Case "Office2010BlueToolStripMenuItem"
                 KryptonManager1.GlobalPaletteMode = PaletteModeManager.Office2010Blue

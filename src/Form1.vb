@@ -121,7 +121,7 @@ Partial Public Class Form1
     Private hIcon As IntPtr
     Private Process As New Process
     Private psBattery As PowerStatus = SystemInformation.PowerStatus
-    Private pcs As String
+    Private lastLineStatus As String
     Private tmp_val As String
     Private p_perc As Integer
     Private static_icon As Integer
