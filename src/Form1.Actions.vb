@@ -215,7 +215,8 @@ Partial Public Class Form1
 
     Private Sub Close_Monitor()
         Try
-            ' For SC_MONITORPOWER, MONITOR_OFF turns the display off. 1 is low power, MONITOR_ON is on.
+            ' For SC_MONITORPOWER, MONITOR_OFF turns the display off. 1 is low power and MONITOR_ON
+            ' is on.
             SendMessage(Me.Handle, WM_SYSCOMMAND, SC_MONITORPOWER, MONITOR_OFF)
         Catch
         End Try
